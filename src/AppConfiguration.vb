@@ -1,0 +1,15 @@
+Imports System.Configuration
+
+Public Class AppConfiguration
+    Inherits ConfigurationSection
+
+    ''' <summary>
+    ''' The value comes from the application setting TimeClockConnectionString.
+    ''' </summary>
+    <ConfigurationProperty("ConnectionString")> Public ReadOnly Property ConnectionString() As String
+        Get
+            Return My.Settings.TimeClockConnectionString.ToString
+        End Get
+    End Property
+
+End Class
