@@ -576,7 +576,7 @@ Public Class clsUtilities
     Friend Function EmployeeClockedIn(ByVal EmployeeID As Integer) As Boolean
         Dim myConnection As New OleDbConnection(Config.ConnectionString)
         ' The rows counted here are punches that have a punch-in time but no punch-out time.
-        Dim objcmd As New OleDbCommand("Select Max(TimeClockID), PunchInTime from tblEmployeeTimeCard where EmployeeID = " & EmployeeID & "and punchintime is not null and punchouttime is null  group by punchintime, punchouttime", myConnection)
+        Dim objcmd As New OleDbCommand("Select Max(TimeClockID), PunchInTime from tblEmployeeTimeCard where EmployeeID = " & EmployeeID & " and punchintime is not null and punchouttime is null  group by punchintime, punchouttime", myConnection)
         myConnection.Open()
         Dim dr As OleDbDataReader = objcmd.ExecuteReader()
         Dim PunchInTime As Date

@@ -37,6 +37,8 @@ Public Class frmMain
         End Get
         Set(ByVal value As Boolean)
             _TrialStatus = value
+            SplashScreen1.Trial = value
+            SplashScreen1.lblTrial.Visible = value
         End Set
     End Property
 #End Region

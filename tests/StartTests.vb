@@ -1,0 +1,61 @@
+Imports InteractiveStudios.QlmLicenseLib
+Imports Xunit
+
+Public Class StartTests
+
+    Private Const Refusal As String = "The license key is not valid."
+
+    <Fact>
+    Public Sub StartShowsTheRefusalThenTheLockedMainWindowWithTheCompanies()
+        UseFreshDatabase()
+        For Each name As String In {"Acme", "Globex"}
+            Dim company As New clsUtilities With {.CompanyName = name, .State = 1, .AddressLine1 = "", .AddressLine2 = "", .City = "", .zip = "", .Phone = "", .Fax = ""}
+            Assert.True(company.SaveCompanyData())
+        Next
+        Dim main As New frmMain
+        Answering(Sub() main.Show(),
+                  Sub(dialog)
+                      Assert.Equal(Refusal, DirectCast(dialog, frmLicenseActivation).Label2.Text)
+                      dialog.Close()
+                  End Sub)
+        Assert.Equal({"Acme", "Globex"}, DirectCast(main.cboCompany.DataSource, DataTable).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("CompanyName"))))
+        Assert.False(main.btnAddCompany.Enabled)
+        Assert.False(main.UltraToolbarsManager1.Toolbars(0).Visible)
+        Assert.True(main.UltraToolbarsManager1.Toolbars(1).Visible)
+        Assert.False(main.MenuStrip1.Visible)
+        main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub LicenceCheckRefusesAndStoresNoKey()
+        Dim license As New QlmLicense
+        Dim message As String = ""
+        Assert.False(New LicenseValidator().ValidateLicenseAtStartup("HOST", message, license))
+        Assert.Equal(Refusal, message)
+        Assert.Equal(ELicenseStatus.LS_AN_ERROR_OCCURRED, license.GetStatus())
+        Dim activationKey As String = "", computerKey As String = ""
+        license.ReadKeys(activationKey, computerKey)
+        Assert.Equal("", activationKey & computerKey)
+    End Sub
+
+    <Fact>
+    Public Sub ActivationRejectsAShortKeyAndIsRefusedForALongerOne()
+        Dim dialog As New frmLicenseActivation
+        Answering(Sub() dialog.ShowDialog(),
+                  Sub(form)
+                      dialog.txtActivationKey.Text = "ABCD"
+                      dialog.btnActivate.PerformClick()
+                      dialog.txtActivationKey.Text = "ABCDE-12345"
+                      dialog.btnActivate.PerformClick()
+                      ' Without a validated trial, Continue Trial leaves the dialog as it is.
+                      dialog.btnContinueTrial.PerformClick()
+                      Assert.True(dialog.Visible)
+                      dialog.Close()
+                  End Sub,
+                  Message("Please enter a valid activation key."),
+                  Message("Activation failed."))
+        Dim activationKey As String = "", computerKey As String = ""
+        Call New QlmLicense().ReadKeys(activationKey, computerKey)
+        Assert.Equal("", activationKey & computerKey)
+    End Sub
+End Class
