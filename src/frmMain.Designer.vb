@@ -324,6 +324,7 @@ Partial Class frmMain
         '
         'cboEmployee
         '
+        Me.cboEmployee.DisplayMember = "EmployeeName"
         Me.cboEmployee.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboEmployee.Enabled = False
         Me.cboEmployee.ForeColor = System.Drawing.Color.Navy
@@ -332,6 +333,7 @@ Partial Class frmMain
         Me.cboEmployee.Name = "cboEmployee"
         Me.cboEmployee.Size = New System.Drawing.Size(498, 24)
         Me.cboEmployee.TabIndex = 43
+        Me.cboEmployee.ValueMember = "EmployeeID"
         '
         'btnAddTask
         '
@@ -375,7 +377,7 @@ Partial Class frmMain
         '
         'cboTask
         '
-        Me.cboTask.DisplayMember = "TaskDesc"
+        Me.cboTask.DisplayMember = "TaskName"
         Me.cboTask.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.cboTask.Enabled = False
         Me.cboTask.ForeColor = System.Drawing.Color.Navy
@@ -384,7 +386,7 @@ Partial Class frmMain
         Me.cboTask.Name = "cboTask"
         Me.cboTask.Size = New System.Drawing.Size(498, 24)
         Me.cboTask.TabIndex = 38
-        Me.cboTask.ValueMember = "TaskDesc"
+        Me.cboTask.ValueMember = "TaskID"
         '
         'cboProject
         '

@@ -8,10 +8,8 @@ Public Class StartTests
     <Fact>
     Public Sub StartShowsTheRefusalThenTheLockedMainWindowWithTheCompanies()
         UseFreshDatabase()
-        For Each name As String In {"Acme", "Globex"}
-            Dim company As New clsUtilities With {.CompanyName = name, .State = 1, .AddressLine1 = "", .AddressLine2 = "", .City = "", .zip = "", .Phone = "", .Fax = ""}
-            Assert.True(company.SaveCompanyData())
-        Next
+        AddCompany("Acme")
+        AddCompany("Globex")
         Dim main As New frmMain
         Answering(Sub() main.Show(),
                   Sub(dialog)

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports Mono.Data.Sqlite
 Imports Xunit
 
 ' The tests share the program's settings and forms, so they run one at a time.
@@ -8,10 +9,37 @@ Imports Xunit
 ''' <summary>A fresh database for each test, and answers to the dialogs that a step opens.</summary>
 Friend Module TestSupport
 
+    Private DatabaseFile As String
+
     ''' <summary>Points the program at a new database file, made from the shipped schema on first use.</summary>
     Friend Sub UseFreshDatabase()
-        Dim file As String = Path.Combine(Path.GetTempPath(), "timeclock-test-" & Guid.NewGuid().ToString("N") & ".db")
-        Global.RENBEDOR.TimeClock.My.MySettings.Default("TimeClockConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & file
+        DatabaseFile = Path.Combine(Path.GetTempPath(), "timeclock-test-" & Guid.NewGuid().ToString("N") & ".db")
+        Global.RENBEDOR.TimeClock.My.MySettings.Default("TimeClockConnectionString") = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & DatabaseFile
+    End Sub
+
+    ''' <summary>Reads the test's database directly, for what the program has no reader of.</summary>
+    Friend Function Query(ByVal sql As String) As DataTable
+        Dim table As New DataTable
+        Using adapter As New SqliteDataAdapter(sql, "Data Source=" & DatabaseFile)
+            adapter.Fill(table)
+        End Using
+        Return table
+    End Function
+
+    Friend Sub AddCompany(ByVal name As String)
+        Assert.True(New clsUtilities With {.CompanyName = name, .State = 1}.SaveCompanyData())
+    End Sub
+
+    Friend Sub AddProject(ByVal companyID As Integer, ByVal name As String)
+        Call New clsUtilities With {.CompanyID = companyID, .ProjectName = name}.SaveProject()
+    End Sub
+
+    Friend Sub AddTask(ByVal companyID As Integer, ByVal projectID As Integer, ByVal name As String)
+        Call New clsUtilities With {.CompanyID = companyID, .ProjectID = projectID, .TaskName = name}.SaveTask()
+    End Sub
+
+    Friend Sub AddEmployee(ByVal companyID As Integer, ByVal lastName As String, ByVal pin As Integer, Optional ByVal active As Boolean = True)
+        Call New clsUtilities With {.CompanyID = companyID, .LastName = lastName, .FirstName = "Pat", .PIN = pin, .Active = active}.SaveEmployee()
     End Sub
 
     ''' <summary>
@@ -62,6 +90,18 @@ Friend Module TestSupport
     Private Function VisibleForms() As List(Of Form)
         Return Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Visible AndAlso f.Modal).ToList()
     End Function
+
+    ''' <summary>Shows the main window as the program does; the licence dialog that its Load opens is closed.</summary>
+    Friend Function StartMain() As frmMain
+        Dim main As New frmMain
+        Answering(Sub() main.Show(), Sub(dialog) dialog.Close())
+        Return main
+    End Function
+
+    ''' <summary>Clicks the toolbar button of the tool with the given key, as a user would.</summary>
+    Friend Sub ClickTool(ByVal main As frmMain, ByVal key As String)
+        main._frmMain_Toolbars_Dock_Area_Top.Controls.OfType(Of Button)().Single(Function(b) b.Text = key).PerformClick()
+    End Sub
 
     ''' <summary>The text of a message box (Mono's message box form keeps it in a private field).</summary>
     Friend Function MessageText(ByVal box As Form) As String
