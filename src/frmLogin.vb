@@ -1,8 +1,8 @@
 Public Class frmLogin
     Private _isAdmin As Boolean
     ''' <summary>
-    ''' Hiding the form ends ShowDialog and keeps the form alive, so the caller can still read
-    ''' IsAdmin.
+    ''' Setting DialogResult ends ShowDialog and keeps the form alive, so the caller can still read
+    ''' IsAdmin. (Ending it with Hide left the main window disabled under Mono.)
     ''' </summary>
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
 
@@ -16,7 +16,7 @@ Public Class frmLogin
             _isAdmin = False
         End If
 
-        Me.Hide()
+        Me.DialogResult = DialogResult.OK
 
     End Sub
 

@@ -103,6 +103,16 @@ Friend Module TestSupport
         main._frmMain_Toolbars_Dock_Area_Top.Controls.OfType(Of Button)().Single(Function(b) b.Text = key).PerformClick()
     End Sub
 
+    ''' <summary>Logs the seeded administrator (employee 1, PIN 1234) in through the login tool.</summary>
+    Friend Sub LoginAsAdmin(ByVal main As frmMain, Optional ByVal pin As String = "1234")
+        Answering(Sub() ClickTool(main, "Administrative Login"),
+                  Sub(login)
+                      DirectCast(login, frmLogin).cboEmp.SelectedIndex = DirectCast(login, frmLogin).cboEmp.FindStringExact("Administrator, System")
+                      DirectCast(login, frmLogin).txtPin.Text = pin
+                      DirectCast(login, frmLogin).OK.PerformClick()
+                  End Sub)
+    End Sub
+
     ''' <summary>The text of a message box (Mono's message box form keeps it in a private field).</summary>
     Friend Function MessageText(ByVal box As Form) As String
         Dim field As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
