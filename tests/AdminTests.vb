@@ -27,6 +27,11 @@ Public Class AdminTests
         Assert.False(Unlocked(main))
         LoginAsAdmin(main)
         Assert.True(Unlocked(main))
+        Answering(Sub() ClickTool(main, "Activate Product"),
+                  Sub(dialog)
+                      Assert.IsType(Of frmLicenseActivation)(dialog)
+                      dialog.Close()
+                  End Sub)
         main.Close()
     End Sub
 

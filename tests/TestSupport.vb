@@ -26,6 +26,22 @@ Friend Module TestSupport
         Return table
     End Function
 
+    ''' <summary>A finished punch at the given times (the program itself only punches at Now).</summary>
+    Friend Sub AddPunch(ByVal employeeID As Integer, ByVal companyID As Integer, ByVal projectID As Integer, ByVal taskID As Integer, ByVal punchIn As Date, ByVal punchOut As Date)
+        Using connection As New SqliteConnection("Data Source=" & DatabaseFile)
+            connection.Open()
+            Using command As New SqliteCommand("insert into tblEmployeeTimeCard (EmployeeID, CompanyID, ProjectID, TaskID, PunchInTime, PunchOutTime) values (@e, @c, @p, @t, @in, @out)", connection)
+                command.Parameters.AddWithValue("@e", employeeID)
+                command.Parameters.AddWithValue("@c", companyID)
+                command.Parameters.AddWithValue("@p", projectID)
+                command.Parameters.AddWithValue("@t", taskID)
+                command.Parameters.AddWithValue("@in", punchIn.ToString("yyyy-MM-dd HH:mm:ss"))
+                command.Parameters.AddWithValue("@out", punchOut.ToString("yyyy-MM-dd HH:mm:ss"))
+                command.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
     Friend Sub AddCompany(ByVal name As String)
         Assert.True(New clsUtilities With {.CompanyName = name, .State = 1}.SaveCompanyData())
     End Sub
