@@ -64,6 +64,7 @@ Friend Module TestSupport
     ''' </summary>
     Friend Sub Answering(ByVal [step] As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim pending As New Queue(Of Action(Of Form))(answers)
+        Dim boxes As New List(Of Form)
         Dim seen As New HashSet(Of Form)(VisibleForms())
         Dim unexpected As String = Nothing
         Dim failure As Exception = Nothing
@@ -72,6 +73,7 @@ Friend Module TestSupport
             Sub()
                 For Each f As Form In VisibleForms()
                     If seen.Add(f) Then
+                        If MessageField(f) IsNot Nothing Then boxes.Add(f)
                         If pending.Count = 0 Then
                             unexpected = If(unexpected, f.Text & ": " & MessageText(f))
                             f.BeginInvoke(New Action(AddressOf f.Close))
@@ -97,6 +99,8 @@ Friend Module TestSupport
         Finally
             timer.Stop()
             timer.Dispose()
+            ' Disposed here rather than by Mono's finalizer, which lays out their owner dialogs.
+            boxes.ForEach(Sub(box) box.Dispose())
         End Try
         If failure IsNot Nothing Then Throw New Exception("A dialog's answer failed", failure)
         Assert.True(unexpected Is Nothing, "Unexpected dialog: " & unexpected)
@@ -131,8 +135,11 @@ Friend Module TestSupport
 
     ''' <summary>The text of a message box (Mono's message box form keeps it in a private field).</summary>
     Friend Function MessageText(ByVal box As Form) As String
-        Dim field As FieldInfo = box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Return If(field Is Nothing, box.Text, CStr(field.GetValue(box)))
+        Return If(MessageField(box) Is Nothing, box.Text, CStr(MessageField(box).GetValue(box)))
+    End Function
+
+    Private Function MessageField(ByVal box As Form) As FieldInfo
+        Return box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
     ''' <summary>An answer that checks a message box's text and closes it with the given button.</summary>
