@@ -83,6 +83,31 @@ Public Class frmReports
     End Sub
 
     Private Sub ExportToExcelToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToExcelToolStripMenuItem.Click
+        SaveShownReport("Excel Files (*.xls)|*.xls", Sub(file) XlsExport1.Export(rptViewer.Document, file))
+    End Sub
 
+    Private Sub ExportToPDFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToPDFToolStripMenuItem.Click
+        SaveShownReport("PDF Files (*.pdf)|*.pdf", Sub(file) Call New ActiveReports.Export.Pdf.PdfExport().Export(rptViewer.Document, file))
+    End Sub
+
+    Private Sub ExportToTextToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToTextToolStripMenuItem.Click
+        SaveShownReport("Text Files (*.txt)|*.txt", Sub(file) Call New ActiveReports.Export.Text.TextExport().Export(rptViewer.Document, file))
+    End Sub
+
+    Private Sub ExportToHTMLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToHTMLToolStripMenuItem.Click
+        SaveShownReport("HTML Files (*.html)|*.html", Sub(file) Call New ActiveReports.Export.Html.HtmlExport().Export(rptViewer.Document, file))
+    End Sub
+
+    Private Sub ExportToTIFFToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportToTIFFToolStripMenuItem.Click
+        SaveShownReport("TIFF Files (*.tif)|*.tif", Sub(file) Call New ActiveReports.Export.Tiff.TiffExport().Export(rptViewer.Document, file))
+    End Sub
+
+    ''' <summary>
+    ''' Asks for the file with Dialog and writes the shown report there in that format; cancelling
+    ''' the dialog writes nothing.
+    ''' </summary>
+    Private Sub SaveShownReport(ByVal filter As String, ByVal write As Action(Of String))
+        Dialog.Filter = filter
+        If Dialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then write(Dialog.FileName)
     End Sub
 End Class
