@@ -73,6 +73,8 @@ Friend Module TestSupport
             Sub()
                 For Each f As Form In VisibleForms()
                     If seen.Add(f) Then
+                        ' A dialog shown again (as the same object) counts as new once hidden.
+                        AddHandler f.VisibleChanged, Sub() If Not f.Visible Then seen.Remove(f)
                         If MessageField(f) IsNot Nothing Then boxes.Add(f)
                         If pending.Count = 0 Then
                             unexpected = If(unexpected, f.Text & ": " & MessageText(f))
