@@ -56,4 +56,18 @@ Public Class StartTests
         Call New QlmLicense().ReadKeys(activationKey, computerKey)
         Assert.Equal("", activationKey & computerKey)
     End Sub
+
+    <Fact>
+    Public Sub CodeDialogsAnswerOkOrCancelAndKeepTheCode()
+        Dim request As New frmAuthorizationRequest
+        Answering(Sub() request.ShowDialog(),
+                  Sub(f)
+                      request.TextAuthReqCode.Text = "REQ-1"
+                      request.btnOK.PerformClick()
+                  End Sub)
+        Assert.Equal({"1", "REQ-1"}, {CStr(request.modalResult), request.TextAuthReqCode.Text})
+        Dim code As New frmInputAcctCode
+        Answering(Sub() code.ShowDialog(), Sub(f) code.btnCancel.PerformClick())
+        Assert.Equal(2, code.modalResult)
+    End Sub
 End Class
