@@ -53,7 +53,7 @@ Public Class ReportTests
                   End Sub)
         main.Close()
         Dim lines = text.Split({vbLf}, StringSplitOptions.None).
-            Select(Function(l) String.Join(" ", Regex.Replace(l, "\d+/\d+/\d+ \d+:\d+", "").Split({" "c}, StringSplitOptions.RemoveEmptyEntries))).
+            Select(Function(l) String.Join(" ", Regex.Replace(l, "\d+/\d+/\d+ \d+:\d+( [AP]M)?", "").Split({" "c}, StringSplitOptions.RemoveEmptyEntries))).
             Where(Function(l) l <> "")
         Return String.Join("|", lines.SkipWhile(Function(l) Not l.StartsWith("For ")))
     End Function
