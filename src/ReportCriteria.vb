@@ -135,13 +135,14 @@ Public Class ReportCriteria
     End Function
     ''' <summary>
     ''' Starts with " and" because the FROM part already opens the WHERE. BETWEEN includes both
-    ''' ends, so a ToDate with no time part stops at midnight at the start of that day.
+    ''' ends, so a ToDate with no time part stops at midnight at the start of that day. Jet reads
+    ''' a #date# month first, so the dates are written that way whatever the regional settings.
     ''' </summary>
     Private Function WhereClause() As String
         Dim strWC As String = ""
 
         'DATE QUALIFIERS ARE INCLUDED IN THIS REPORTS QUERY
-        strWC = " and PunchInTime between #" & FromDate & "# and #" & ToDate & "#"
+        strWC = " and PunchInTime between #" & FromDate.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# and #" & ToDate.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
 
         ' Any other ReportType, including Nothing, keeps only the date filter and so covers every
         ' company, project, task and employee.

@@ -55,7 +55,18 @@ Friend Module TestSupport
     End Sub
 
     Friend Sub AddEmployee(ByVal companyID As Integer, ByVal lastName As String, ByVal pin As Integer, Optional ByVal active As Boolean = True)
-        Call New clsUtilities With {.CompanyID = companyID, .LastName = lastName, .FirstName = "Pat", .PIN = pin, .Active = active}.SaveEmployee()
+        Assert.True(New clsUtilities With {.CompanyID = companyID, .LastName = lastName, .FirstName = "Pat", .PIN = pin, .Active = active}.SaveEmployee())
+    End Sub
+
+    ''' <summary>Runs a step with the regional settings of the named culture.</summary>
+    Friend Sub InCulture(ByVal name As String, ByVal [step] As Action)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(name)
+        Try
+            [step]()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
     End Sub
 
     ''' <summary>

@@ -147,7 +147,8 @@ Namespace Global.System.Data.OleDb
         ''' <summary>
         ''' Text in single or double quotes becomes a single-quoted literal, and text that is a date
         ''' in the current culture (as Now() and Date values print) becomes a stored date; #date#
-        ''' literals become stored dates; &amp;, and + beside a text literal, join text.
+        ''' literals, which Jet reads month first whatever the culture, become stored dates; &amp;, and
+        ''' + beside a text literal, join text.
         ''' </summary>
         Friend Function Translate(ByVal sql As String) As String
             Dim out As New StringBuilder()
@@ -173,7 +174,7 @@ Namespace Global.System.Data.OleDb
                     afterText = True
                 ElseIf c = "#"c Then
                     Dim close As Integer = sql.IndexOf("#"c, i + 1)
-                    out.Append("'" & Date.Parse(sql.Substring(i + 1, close - i - 1), CultureInfo.CurrentCulture).ToString(StoredDate, CultureInfo.InvariantCulture) & "'")
+                    out.Append("'" & Date.Parse(sql.Substring(i + 1, close - i - 1), CultureInfo.InvariantCulture).ToString(StoredDate, CultureInfo.InvariantCulture) & "'")
                     i = close
                     afterText = False
                 ElseIf c = "&"c OrElse (c = "+"c AndAlso (afterText OrElse NextIsText(sql, i + 1))) Then
