@@ -288,10 +288,8 @@ Public Class clsUtilities
             Return False
         End If
         Dim sql As String = "Insert into tblProject (CompanyID, ProjectName) values (" & _companyID & ",'" & Replace(_ProjectName, "'", "''") & "')"
-        ' Only the empty-name check can make this return False, because the result of ExecuteQuery
-        ' is not passed back.
-        ExecuteQuery(sql)
-        Return True
+        ' A database error shown by ExecuteQuery makes this return False.
+        Return ExecuteQuery(sql)
     End Function
 
     Friend Sub UpdateProject()
@@ -308,8 +306,7 @@ Public Class clsUtilities
             Return False
         End If
         Dim sql As String = "Insert into tblTask (CompanyID, ProjectID, TaskName) values (" & _companyID & "," & _projectID & ",'" & Replace(_taskName, "'", "''") & "')"
-        ExecuteQuery(sql)
-        Return True
+        Return ExecuteQuery(sql)
     End Function
 
     Friend Sub UpdateTask()
@@ -328,10 +325,11 @@ Public Class clsUtilities
         End If
 
         ' Booleans turn into the text True or False, which Jet reads as boolean literals. Admin
-        ' and Active reach the table as EmpActive through these.
+        ' and Active reach the table as EmpActive through these. Str writes the pay rates with a
+        ' decimal point whatever the regional settings.
         sql = "Insert into tblEmployee (SupervisorID, PIN, RegPayRate, LastName, FirstName, OTPayRate, CompanyID, Admin, EmpActive) " & _
-              "Values (" & _supervisorID & "," & _PIN & "," & _regPayRate & ",'" & Replace(_lastName, "'", "''") & "','" & Replace(_firstName, "'", "''") & "'," & _otPayRate & "," & _companyID & "," & _Admin & ", " & _Active & ")"
-        ExecuteQuery(sql)
+              "Values (" & _supervisorID & "," & _PIN & "," & Str(_regPayRate) & ",'" & Replace(_lastName, "'", "''") & "','" & Replace(_firstName, "'", "''") & "'," & Str(_otPayRate) & "," & _companyID & "," & _Admin & ", " & _Active & ")"
+        Return ExecuteQuery(sql)
 
     End Function
 
@@ -340,10 +338,10 @@ Public Class clsUtilities
 
         sql = "Update tblEmployee set SupervisorID = " & _supervisorID & ", "
         sql = sql & " PIN = " & _PIN & ", "
-        sql = sql & " RegPayRate=" & _regPayRate & ","
+        sql = sql & " RegPayRate=" & Str(_regPayRate) & ","
         sql = sql & " LastName ='" & Replace(_lastName, "'", "''") & "',"
         sql = sql & " FirstName = '" & Replace(_firstName, "'", "''") & "',"
-        sql = sql & " OTPayRate = " & _otPayRate & ","
+        sql = sql & " OTPayRate = " & Str(_otPayRate) & ","
         sql = sql & " CompanyID = " & _companyID & ","
         sql = sql & " Admin = " & _Admin & ","
         sql = sql & " EmpActive = " & _Active
@@ -355,15 +353,17 @@ Public Class clsUtilities
 
     ''' <summary>
     ''' This loads the stored PIN into the PIN property and then compares. If no employee matches,
-    ''' PIN keeps whatever value it had before, and the comparison uses that value.
+    ''' no PIN is correct.
     ''' </summary>
     Friend Function CorrectPin(ByVal employeeID As Integer, ByVal Pin As Integer) As Boolean
         Dim myConnection As New OleDbConnection(Config.ConnectionString)
         Dim objCmd As New OleDbCommand("Select Pin from tblEmployee Where EmployeeID = " & employeeID, myConnection)
         myConnection.Open()
         Dim dr As OleDbDataReader = objCmd.ExecuteReader()
+        Dim found As Boolean = False
         While dr.Read()
             _PIN = dr.GetInt32(0)
+            found = True
             ' NextResult moves past the whole result set, so the next Read returns False. Only the
             ' first row is ever read. The same holds for the other reader loops in this class.
             dr.NextResult()
@@ -371,7 +371,7 @@ Public Class clsUtilities
 
         dr.Close()
         myConnection.Close()
-        If Pin = _PIN Then
+        If found AndAlso Pin = _PIN Then
             Return True
         End If
         Return False
@@ -516,11 +516,10 @@ Public Class clsUtilities
         Dim Adapt As New OleDbDataAdapter("Select EmployeeID, LastName &', '& FirstName as EmployeeName from tblEmployee where companyid = " & _companyID & " AND EmpActive = True", myConnection)
         Dim DS As New DataSet
         Try
-            ' Any fill error is ignored, and a DataSet with no rows or a partly filled one is
-            ' returned.
             Adapt.Fill(DS, "Employees")
-        Catch
-
+        Catch ex As Exception
+            ' A fill error is shown to the user, and whatever was loaded is still returned.
+            MessageBox.Show(ex.Message)
         End Try
 
         myConnection.Close()
@@ -536,8 +535,8 @@ Public Class clsUtilities
         Dim DS As New DataSet
         Try
             Adapt.Fill(DS, "Employees")
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         myConnection.Close()
@@ -642,38 +641,38 @@ Public Class clsUtilities
         ' The four deletes run as separate statements with no transaction, so if a later one
         ' fails, the earlier deletes stay done. Time card rows are not touched.
         sql = "Delete from tblCompanyInfo where companyID = " & _companyID
-        ExecuteQuery(sql)
+        Dim deleted As Boolean = ExecuteQuery(sql)
 
         sql = "Delete from tblProject where companyID = " & _companyID
-        ExecuteQuery(sql)
+        deleted = ExecuteQuery(sql) And deleted
 
         sql = "Delete from tblTask where companyID = " & _companyID
-        ExecuteQuery(sql)
+        deleted = ExecuteQuery(sql) And deleted
 
         sql = "Delete from tblEmployee where companyid = " & _companyID
-        ExecuteQuery(sql)
+        Return ExecuteQuery(sql) And deleted
     End Function
 
     Public Function deleteProject() As Boolean
         Dim sql As String
         ' Deleting a project also removes its tasks, matched on both company and project.
         sql = "Delete from tblProject where companyID = " & _companyID & " and ProjectID = " & _projectID
-        ExecuteQuery(sql)
+        Dim deleted As Boolean = ExecuteQuery(sql)
         sql = "Delete from tblTask where companyID = " & _companyID & " and projectid = " & _projectID
-        ExecuteQuery(sql)
+        Return ExecuteQuery(sql) And deleted
     End Function
 
     Public Function deleteTask() As Boolean
         Dim sql As String
         ' All three IDs must match, so a task under a different project is not deleted.
         sql = "Delete from tblTask where companyID = " & _companyID & " and projectid = " & _projectID & " and taskID = " & _taskID
-        ExecuteQuery(sql)
+        Return ExecuteQuery(sql)
     End Function
 
     Public Function deleteEmployee() As Boolean
         Dim sql As String
         sql = "Delete from tblEmployee where companyid = " & _companyID & " and employeeid = " & _employeeID
-        ExecuteQuery(sql)
+        Return ExecuteQuery(sql)
     End Function
 
     ''' <summary>

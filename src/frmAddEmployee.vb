@@ -12,6 +12,11 @@ Public Class frmAddEmployee
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
 
+        ' A PIN that is not a number is refused, and the dialog stays open with its entries.
+        If Len(txtPin.Text) > 0 AndAlso Not IsNumeric(txtPin.Text) Then
+            MessageBox.Show("Please Enter a numeric PIN", "Form Incomplete", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         ' Setting DialogResult on a modal form closes it once this handler returns, so the save
         ' runs just before the dialog goes away.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
@@ -54,8 +59,8 @@ Public Class frmAddEmployee
 
             cboCompany.SelectedIndex = oclsUtilities.FindKey(oclsUtilities.CompanyID, cboCompany)
 
-        Catch
-
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
 
         End Try
@@ -110,7 +115,7 @@ Public Class frmAddEmployee
         oclsUtilities.FirstName = txtFirstName.Text
 
         ' An empty PIN is stored as 0. The box takes at most four characters, so a numeric PIN is
-        ' at most 9999; non-digit text makes CInt throw.
+        ' at most 9999; OK_Button_Click has refused text that is not a number.
         If Len(txtPin.Text) > 0 Then
             oclsUtilities.PIN = CInt(txtPin.Text)
         Else
@@ -267,8 +272,8 @@ Public Class frmAddEmployee
     Private Sub cboChooseEmployee_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboChooseEmployee.SelectedIndexChanged
 
         ' Until ValueMember is set after binding, SelectedValue is the row view itself rather than
-        ' an ID, so that case is skipped.
-        If cboChooseEmployee.SelectedValue.ToString() = "System.Data.DataRowView" Then
+        ' an ID, and an empty list has no SelectedValue, so those cases are skipped.
+        If cboChooseEmployee.SelectedValue Is Nothing OrElse cboChooseEmployee.SelectedValue.ToString() = "System.Data.DataRowView" Then
 
         Else
             ' After switching, the next Update saves to the newly chosen employee.

@@ -38,6 +38,9 @@ Public Class frmLogin
         Dim ds As DataSet
         'since it's a list of all the employees, return all of them in a comboboxr
         ds = Util.ReturnAllEmployees
+        ' A sorted combo box cannot be bound to a list, so the list itself is sorted by name.
+        cboEmp.Sorted = False
+        ds.Tables("AllEmployees").DefaultView.Sort = "EmployeeName"
         cboEmp.DataSource = ds.Tables("AllEmployees")
         cboEmp.DisplayMember = "EmployeeName"
         ' SelectedValue is then the EmployeeID that OK_Click passes to CorrectPin.

@@ -192,6 +192,7 @@ Public Class frmMain
         expectedID = cboCompany.SelectedValue
         frm = New frmAddCompany(cboCompany.SelectedValue)
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
         ' Reload from parent to child, because each Load method reads the SelectedValue of the
         ' combos above it.
@@ -210,6 +211,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmAddProject(cboCompany.SelectedValue)
         frm.ShowDialog()
+        frm.Dispose()
         LoadProjects()
         Me.Cursor = Cursors.Default
     End Sub
@@ -218,10 +220,14 @@ Public Class frmMain
         Dim frm As frmAddProject
         Me.Cursor = Cursors.WaitCursor
         Dim expectedID As Integer = cboProject.SelectedValue
+        ' Read before the reload below, which selects the first task and employee.
+        Dim expectedTaskID As Integer = _taskID
+        Dim expectedEmployeeID As Integer = _employeeID
 
         ' Passes the stored _companyID, while adding a project passes the combo's current value.
         frm = New frmAddProject(_companyID, cboProject.SelectedValue, cboProject.Text)
         frm.ShowDialog()
+        frm.Dispose()
 
         'refreshes lists
         LoadProjects()
@@ -229,10 +235,9 @@ Public Class frmMain
         LoadEmployees()
         Dim UTILS As clsUtilities = New clsUtilities()
         cboProject.SelectedIndex = UTILS.FindKey(expectedID, cboProject)
-        ' _taskID and _employeeID still hold the selections made before the reload, so those items
-        ' are selected again.
-        cboTask.SelectedIndex = UTILS.FindKey(_taskID, cboTask)
-        cboEmployee.SelectedIndex = UTILS.FindKey(_employeeID, cboEmployee)
+        ' The task and employee chosen before the reload are selected again.
+        cboTask.SelectedIndex = UTILS.FindKey(expectedTaskID, cboTask)
+        cboEmployee.SelectedIndex = UTILS.FindKey(expectedEmployeeID, cboEmployee)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -241,6 +246,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmAddTask(_companyID, _projectID)
         frm.ShowDialog()
+        frm.Dispose()
         LoadTasks()
         Me.Cursor = Cursors.Default
     End Sub
@@ -249,14 +255,16 @@ Public Class frmMain
         Dim frm As frmAddTask
         Me.Cursor = Cursors.WaitCursor
         Dim expectedID As Integer = cboTask.SelectedValue
+        Dim expectedEmployeeID As Integer = _employeeID
         frm = New frmAddTask(_companyID, _projectID, cboTask.SelectedValue, cboTask.Text)
         frm.ShowDialog()
+        frm.Dispose()
         'refreshes lists
         LoadTasks()
         LoadEmployees()
         Dim UTILS As clsUtilities = New clsUtilities()
         cboTask.SelectedIndex = UTILS.FindKey(expectedID, cboTask)
-        cboEmployee.SelectedIndex = UTILS.FindKey(_employeeID, cboEmployee)
+        cboEmployee.SelectedIndex = UTILS.FindKey(expectedEmployeeID, cboEmployee)
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -274,6 +282,7 @@ Public Class frmMain
         expectedID = cboEmployee.SelectedValue
         frm = New frmAddEmployee(_companyID, _employeeID)
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
         LoadEmployees()
         'sets index to match current location in master list
@@ -345,6 +354,7 @@ Public Class frmMain
         ' modal pad closes.
         Dim Verify As New frmPINPad(cboEmployee.SelectedValue)
         Verify.ShowDialog()
+        Verify.Dispose()
         If Verify.correctPIN Then
             Dim objFill As clsUtilities = New clsUtilities
             ' A clock-in records the company, project and task. A clock-out below sends only the
@@ -363,6 +373,7 @@ Public Class frmMain
     Private Sub btnClockOut_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClockOut.Click
         Dim Verify As New frmPINPad(cboEmployee.SelectedValue)
         Verify.ShowDialog()
+        Verify.Dispose()
         If Verify.correctPIN Then
             Dim objFill As clsUtilities = New clsUtilities
             objFill.ClockOutEmployee(cboEmployee.SelectedValue)
@@ -380,6 +391,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmAddEmployee(_companyID)
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
         LoadEmployees()
     End Sub
@@ -389,6 +401,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmAddCompany
         frm.ShowDialog()
+        frm.Dispose()
         LoadCompanyList()
         Me.Cursor = Cursors.Default
     End Sub
@@ -430,7 +443,7 @@ Public Class frmMain
                     Me.UltraToolbarsManager1.Toolbars(1).Visible = False
                     MenuStrip1.Visible = True
                 End If
-                CurrentLogin.Close()
+                CurrentLogin.Dispose()
             Case "Admin Logoff"
                 ' Reverses the admin login: toolbar 0 and the menu are hidden, and the login
                 ' toolbar is shown again.
@@ -451,6 +464,7 @@ Public Class frmMain
         ' The string chooses the report kind: "Employee", "Task", "Project" or "Company".
         frm = New frmReports("Employee")
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -459,6 +473,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmReports("Task")
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -467,6 +482,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmReports("Project")
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -475,6 +491,7 @@ Public Class frmMain
         Me.Cursor = Cursors.WaitCursor
         frm = New frmReports("Company")
         frm.ShowDialog()
+        frm.Dispose()
         Me.Cursor = Cursors.Default
     End Sub
 

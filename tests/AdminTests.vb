@@ -225,8 +225,13 @@ Public Class AdminTests
         Answering(Sub() main.btnAddEmployee.PerformClick(),
                   Sub(f)
                       Dim form As frmAddEmployee = DirectCast(f, frmAddEmployee)
+                      form.txtPin.Text = "12ab"
+                      form.OK_Button.PerformClick()
+                      Assert.True(form.Visible)
+                      form.txtPin.Text = ""
                       form.OK_Button.PerformClick()
                   End Sub,
+                  Message("Please Enter a numeric PIN"),
                   Message("Please Enter Employee Name"))
         Answering(Sub() ClickTool(main, "Add Employee"),
                   Sub(f)
@@ -247,6 +252,19 @@ Public Class AdminTests
         Assert.Equal({"Smith", "Ann", "4242", "2", "12.50", "18.75", "True", "True"},
                      {saved.LastName, saved.FirstName, CStr(saved.PIN), CStr(saved.supervisorid), saved.RegPayRate.ToString("0.00"), saved.OTPayRate.ToString("0.00"), CStr(saved.Admin), CStr(saved.Active)})
         main.Close()
+    End Sub
+
+    <Fact>
+    Public Sub PayRatesAreSavedWhateverTheRegionalFormat()
+        UseFreshDatabase()
+        Dim employee As New clsUtilities With {.CompanyID = 1, .LastName = "Smith", .RegPayRate = 12.5D, .OTPayRate = 18.75D}
+        Answering(Sub() InCulture("de-DE", Sub() Assert.True(employee.SaveEmployee())))
+        employee.EmployeeID = 2
+        employee.RegPayRate = 20.25D
+        Answering(Sub() InCulture("de-DE", AddressOf employee.UpdateEmployee))
+        Dim saved As New clsUtilities With {.CompanyID = 1}
+        saved.ReturnEmployee(2)
+        Assert.Equal({20.25D, 18.75D}, {saved.RegPayRate, saved.OTPayRate})
     End Sub
 
     <Fact>

@@ -11,6 +11,9 @@ Public Class ClockTests
         AddEmployee(1, "Avery", 1111)
         AddEmployee(1, "Blake", 2222)
         ' The seeded administrator is employee 1 of no company, so Acme's start at 2.
+        AddCompany("Globex")
+        AddProject(2, "Mine")
+        AddTask(2, 2, "Dig")
         Return StartMain()
     End Function
 
@@ -55,6 +58,10 @@ Public Class ClockTests
     <Fact>
     Public Sub AWrongPinWritesNothingAndSaysSo()
         Dim main As frmMain = StartWithTwoEmployees()
+        ' Globex has no employees, so none is chosen and no PIN is right.
+        main.cboCompany.SelectedIndex = 1
+        Answering(Sub() main.btnClockIn.PerformClick(), PinPad("0"), Message("Incorrect PIN Number"))
+        main.cboCompany.SelectedIndex = 0
         Answering(Sub() main.btnClockIn.PerformClick(), PinPad("2222"), Message("Incorrect PIN Number"))
         Assert.Equal(0, Query("select * from tblEmployeeTimeCard").Rows.Count)
         Answering(Sub() main.btnClockIn.PerformClick(), PinPad("1111"))
