@@ -495,10 +495,10 @@ Public Class clsUtilities
         myConnection.Open()
         ' Jet's & joins the names into one display column. For example, Smith and Ann become
         ' "Smith, Ann".
-        Dim objCmd As New OleDbDataAdapter("Select EmployeeID, LastName &', '& FirstName as EmployeeName from tblEmployee", myConnection)
+        Dim Adapt As New OleDbDataAdapter("Select EmployeeID, LastName &', '& FirstName as EmployeeName from tblEmployee", myConnection)
         Dim DS As New DataSet
         Try
-            objCmd.Fill(DS, "AllEmployees")
+            Adapt.Fill(DS, "AllEmployees")
         Catch ex As Exception
             ' A fill error is shown to the user, and whatever was loaded is still returned.
             MessageBox.Show(ex.Message)

@@ -4,7 +4,7 @@ Public Class frmAuthorizationRequest
     ''' 0 until a button is pressed; 1 is OK.
     ''' </summary>
     Public modalResult As Integer
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         modalResult = 2 '2 means Cancel Xac nhan ket qua
         ' Hiding, not closing, keeps the entered code readable.
         Me.Hide()

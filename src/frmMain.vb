@@ -412,16 +412,16 @@ Public Class frmMain
     ''' <summary>
     ''' True enables every add/update button and shows toolbar 0. False disables them and hides it.
     ''' </summary>
-    Private Sub UnlockButtons(ByVal IsUnlockedLocked As Boolean)
-        btnAddCompany.Enabled = IsUnlockedLocked
-        btnUpdateCompany.Enabled = IsUnlockedLocked
-        btnAddEmployee.Enabled = IsUnlockedLocked
-        btnUpdateEmployee.Enabled = IsUnlockedLocked
-        btnAddProject.Enabled = IsUnlockedLocked
-        btnUpdateProject.Enabled = IsUnlockedLocked
-        btnAddTask.Enabled = IsUnlockedLocked
-        btnUpdateTask.Enabled = IsUnlockedLocked
-        Me.UltraToolbarsManager1.Toolbars.Item(0).Visible = IsUnlockedLocked
+    Private Sub UnlockButtons(ByVal IsUnlocked As Boolean)
+        btnAddCompany.Enabled = IsUnlocked
+        btnUpdateCompany.Enabled = IsUnlocked
+        btnAddEmployee.Enabled = IsUnlocked
+        btnUpdateEmployee.Enabled = IsUnlocked
+        btnAddProject.Enabled = IsUnlocked
+        btnUpdateProject.Enabled = IsUnlocked
+        btnAddTask.Enabled = IsUnlocked
+        btnUpdateTask.Enabled = IsUnlocked
+        Me.UltraToolbarsManager1.Toolbars.Item(0).Visible = IsUnlocked
     End Sub
 
     Private Sub UltraToolbarsManager1_ToolClick1(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick
