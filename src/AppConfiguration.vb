@@ -8,7 +8,7 @@ Public Class AppConfiguration
     ''' </summary>
     <ConfigurationProperty("ConnectionString")> Public ReadOnly Property ConnectionString() As String
         Get
-            Return My.Settings.TimeClockConnectionString.ToString
+            Return My.Settings.TimeClockConnectionString
         End Get
     End Property
 

@@ -694,7 +694,7 @@ Public Class clsUtilities
             ' The statements here return no rows, so the scalar result is discarded.
             myCommand.ExecuteScalar()
         Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString)
+            MessageBox.Show(ex.Message)
             Return False
         Finally
             myConnection.Close()

@@ -277,7 +277,7 @@ Public Class frmAddEmployee
 
         Else
             ' After switching, the next Update saves to the newly chosen employee.
-            _EmployeeID = cboChooseEmployee.SelectedValue.ToString()
+            _EmployeeID = cboChooseEmployee.SelectedValue
             LoadEmployee()
         End If
     End Sub

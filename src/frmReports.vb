@@ -47,7 +47,6 @@ Public Class frmReports
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        Dim appconfig As New AppConfiguration
         Me.Cursor = Cursors.WaitCursor
         Dim qryResults As New ReportCriteria
         Dim report As New TimeSheet(_reporttype, Format(dtStartDate.Value, "d") & " To " & Format(dtEndDate.Value, "d"), cboFilter.Text)
