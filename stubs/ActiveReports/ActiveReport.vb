@@ -90,24 +90,23 @@ Namespace DataDynamics.ActiveReports
                 For g = 0 To headers.Count - 1
                     If i = 0 OrElse Not Equals(row(headers(g).DataField), _rows(i - 1)(headers(g).DataField)) Then level = g : Exit For
                 Next
-                If i > 0 Then
-                    For g = headers.Count - 1 To level Step -1
-                        If headers.Count - 1 - g < footers.Count Then Print(footers(headers.Count - 1 - g), _rows(i - 1), starts(g), i - 1)
-                    Next
-                End If
+                If i > 0 Then PrintFooters(footers, starts, level, i - 1)
                 For g = level To headers.Count - 1
                     starts(g) = i
                     Print(headers(g), row, i, i)
                 Next
                 PrintAll(GetType(Detail), row, i, i)
             Next
-            If last >= 0 Then
-                For g = headers.Count - 1 To 0 Step -1
-                    If headers.Count - 1 - g < footers.Count Then Print(footers(headers.Count - 1 - g), _rows(last), starts(g), last)
-                Next
-            End If
+            If last >= 0 Then PrintFooters(footers, starts, 0, last)
             PrintAll(GetType(ReportFooter), If(last >= 0, _rows(last), Nothing), 0, last)
             EndPage()
+        End Sub
+
+        ''' <summary>Closes the groups from the innermost out to level, their rows ending at lastRow.</summary>
+        Private Sub PrintFooters(ByVal footers As List(Of Section), ByVal starts As Integer(), ByVal level As Integer, ByVal lastRow As Integer)
+            For g = starts.Length - 1 To level Step -1
+                If starts.Length - 1 - g < footers.Count Then Print(footers(starts.Length - 1 - g), _rows(lastRow), starts(g), lastRow)
+            Next
         End Sub
 
         Private Sub PrintAll(ByVal kind As Type, ByVal row As DataRow, ByVal first As Integer, ByVal last As Integer)
@@ -138,9 +137,7 @@ Namespace DataDynamics.ActiveReports
         Private Sub EndPage()
             If _page Is Nothing Then Return
             _y = PageHeight - Margin - SectionHeight(GetType(PageFooter))
-            For Each s As Section In _sections
-                If TypeOf s Is PageFooter Then Place(s, Nothing, 0, -1)
-            Next
+            PrintAll(GetType(PageFooter), Nothing, 0, -1)
             _page = Nothing
         End Sub
 
